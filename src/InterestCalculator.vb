@@ -116,6 +116,12 @@ Public Class InterestCalculator
                 dropMounth.SelectedIndex = 11
                 Call MonthInterest()
 
+            ' These types have no two-year rate of their own, so two years takes the one-year rate.
+            Case "二年零存整取 整存零取 存本取息"
+                txtNumber.Text = 3.1
+                dropMounth.SelectedIndex = 23
+                Call MonthInterest()
+
             Case "三年零存整取 整存零取 存本取息"
                 txtNumber.Text = 3.3
                 dropMounth.SelectedIndex = 35

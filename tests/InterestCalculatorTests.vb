@@ -62,6 +62,10 @@ Public Class InterestCalculatorTests
             Assert.False(chkDay.Checked)
             Assert.False(chkDay.Enabled)
 
+            Pick(form, "二年零存整取 整存零取 存本取息")
+            Assert.Equal("3.1", Find(Of TextBox)(form, "txtNumber").Text)
+            Assert.Equal("24", Find(Of ComboBox)(form, "dropMounth").SelectedItem)
+
             Pick(form, "七天通知存款")
             Assert.Equal("1.49", Find(Of TextBox)(form, "txtNumber").Text)
             Assert.False(Find(Of Panel)(form, "Panel1").Visible)
