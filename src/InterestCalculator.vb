@@ -73,8 +73,7 @@ Public Class InterestCalculator
 
 
     Private Sub dropYear_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dropYear.SelectedValueChanged
-        Dim obj As Object = dropYear.SelectedItem
-        Select Case obj
+        Select Case dropYear.SelectedItem
             Case "活期存款"
                 txtNumber.Text = 0.5
                 Call MonthInterest()
