@@ -169,17 +169,11 @@ Public Class InterestCalculator
     ''' </summary>
     Protected Function IsNumber(ByVal strNumber As String) As Boolean
         Dim ret As Integer
-        Dim flag As Boolean
-        flag = Integer.TryParse(strNumber, ret)
-        If flag Then Return True
-        Return False
+        Return Integer.TryParse(strNumber, ret)
     End Function
     Protected Function IsDecimal(ByVal strNumber As String) As Boolean
         Dim ret As Decimal
-        Dim flag As Boolean
-        flag = Decimal.TryParse(strNumber, ret)
-        If flag Then Return True
-        Return False
+        Return Decimal.TryParse(strNumber, ret)
     End Function
 
     ''' <summary>
